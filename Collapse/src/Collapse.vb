@@ -1,7 +1,7 @@
 Option Strict On
 Module Collapse
     ''' <summary>
-    ''' Set to true if an error occurrs
+    ''' Set to true if an error occurs
     ''' </summary>
     Public ErrorEncountered As Boolean
     Private AppPath As String
